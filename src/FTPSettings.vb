@@ -12,7 +12,7 @@ Partial Public Class FTPSettings
     Public mainForm As tordaNo
 
     Sub FTPSaveSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FTPSaveSettings.Click
-        saveFileName = "FTPSettings.ini"
+        saveFileName = "ftpSettings.ini"
 
         ' writeToFile appends, so the old file is removed first. Otherwise each save would add a
         ' second copy of every key.

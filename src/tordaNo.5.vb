@@ -286,4 +286,59 @@ Partial Public Class tordaNo
         End Try
     End Sub
 
+    '******write the form to fileName as MXM XML; a setting still at the designer's default is left out
+    Public Sub FileWrite(ByVal fileName As String)
+        Dim defaults As New tordaNo
+        Dim root As New XElement("MXM")
+        Dim item As ListViewItem
+        Dim i As Integer
+
+        saveFileName = fileName
+        If IO.File.Exists(saveFileName) Then
+            IO.File.Delete(saveFileName)
+        End If
+
+        For Each section As String In New String() {"Main", "Preferences", "Overrides", "Network", "FTPServer", "Music"}
+            Dim sectionNode As New XElement(section)
+            For i = 0 To Array.IndexOf(buttonNamesOBJ, Nothing) - 1
+                Dim setting As Control = buttonNamesOBJ(i)
+                ' A control registered twice is written once; the lists are written below.
+                If setting.Name.StartsWith(section) And Not TypeOf setting Is ListView And Array.IndexOf(buttonNamesOBJ, setting) = i Then
+                    If settingValue(setting) <> settingValue(defaults.Controls.Find(setting.Name, True)(0)) Then
+                        sectionNode.Add(New XElement(setting.Name.Substring(section.Length), settingValue(setting)))
+                    End If
+                End If
+            Next
+            If section = "FTPServer" Then
+                For Each item In FTPServerUser.Items
+                    sectionNode.Add(New XElement("User", New XElement("Name", item.SubItems(0).Text), New XElement("Password", item.SubItems(1).Text), _
+                        New XElement("Root", IIf(item.SubItems.Count > 2, item.SubItems(2).Text, ""))))
+                Next
+            End If
+            If sectionNode.HasElements Then root.Add(sectionNode)
+        Next
+
+        For Each item In NewsfeedNewsFeed.Items
+            Dim feed As New XElement("Newsfeed", New XAttribute("Name", item.SubItems(0).Text))
+            For i = 1 To 5
+                feed.Add(New XElement(New String() {"", "URL", "Global", "RotateChannels", "UpdateIntervalMin", "RotateItemInterval"}(i), item.SubItems(i).Text))
+            Next
+            root.Add(feed)
+        Next
+        defaults.Dispose()
+
+        writeToFile(root.ToString() + vbNewLine)
+    End Sub
+
+    ' A setting's value as FileWrite writes it, in a form that searchTag reads back.
+    Private Function settingValue(ByVal setting As Object) As String
+        If TypeOf setting Is CheckBox Then Return setting.Checked.ToString.ToUpper
+        If TypeOf setting Is ComboBox Then
+            If setting.Name = "PreferencesFTPPriority" Then Return setting.Text.Replace(" ", "")
+            If setting.Name = "PreferencesUseCelsius" Or setting.Name = "NetworkUseDHCP" Then Return (setting.SelectedIndex = 0).ToString.ToUpper
+            Return setting.SelectedIndex.ToString
+        End If
+        Return setting.Text
+    End Function
+
 End Class 'tordaNo
