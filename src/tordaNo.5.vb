@@ -212,6 +212,21 @@ Partial Public Class tordaNo
         NewsfeedRotateItemInterval.Value = Val(NewsfeedNewsFeed.FocusedItem.SubItems(5).Text)
     End Sub
 
+    ' An edit in the "Modify:" group goes back to the matching column of the focused feed.
+    Private Sub NewsfeedModify_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles tNewsName.TextChanged, NewsfeedURL.TextChanged, NewsfeedGlobal.CheckedChanged, NewsfeedRotateChannels.CheckedChanged, NewsfeedUpdateIntervalMin.ValueChanged, NewsfeedRotateItemInterval.ValueChanged
+        If NewsfeedNewsFeed.FocusedItem Is Nothing Then Exit Sub
+        Dim column As Integer = Array.IndexOf(New Object() {tNewsName, NewsfeedURL, NewsfeedGlobal, NewsfeedRotateChannels, NewsfeedUpdateIntervalMin, NewsfeedRotateItemInterval}, sender)
+
+        If TypeOf sender Is CheckBox Then
+            NewsfeedNewsFeed.FocusedItem.SubItems(column).Text = sender.Checked.ToString.ToUpper
+        ElseIf TypeOf sender Is NumericUpDown Then
+            NewsfeedNewsFeed.FocusedItem.SubItems(column).Text = sender.Value.ToString
+        Else
+            NewsfeedNewsFeed.FocusedItem.SubItems(column).Text = sender.Text
+        End If
+        gbNewsModify.Text = "Modify: " + tNewsName.Text
+    End Sub
+
     Public Sub bAddUser_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bAddUser.Click
         Dim addUserForm As New addUser
         addUserForm.mainForm = Me

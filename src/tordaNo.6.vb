@@ -381,13 +381,11 @@ Partial Public Class tordaNo
         End If
         'delete old backup!
         success = ftpModule.DeleteRemoteFile("mxm_backup.xml")
-        ' In debug mode a missing mxm_backup.xml ends the upload here. Outside debug mode the
-        ' result of the delete is not checked, so a console with no backup still continues.
+        ' The result of the delete is only logged, so a console with no backup still continues.
         If DEBUGFTP = DEBUGFTPBOOL Then
             writeToFile("<FTP DBG> --------> Deleted old MXM_Backup.xml?: " + success.ToString + vbNewLine)
             If Not success Then
                 writeToFile("<FTP DBG> MXM_Backup.xml not found on Xbox" + vbNewLine)
-                Exit Sub
             End If
         End If
         'rename existing MXM to MXM_backup.XML
