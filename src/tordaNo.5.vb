@@ -327,7 +327,7 @@ Partial Public Class tordaNo
             If section = "FTPServer" Then
                 For Each item In FTPServerUser.Items
                     sectionNode.Add(New XElement("User", New XElement("Name", item.SubItems(0).Text), New XElement("Password", item.SubItems(1).Text), _
-                        New XElement("Root", IIf(item.SubItems.Count > 2, item.SubItems(2).Text, ""))))
+                        New XElement("Root", If(item.SubItems.Count > 2, item.SubItems(2).Text, ""))))
                 Next
             End If
             If sectionNode.HasElements Then root.Add(sectionNode)

@@ -96,11 +96,11 @@ Public Class Ftp
         Try
             If Not Send("TYPE I", "2") OrElse Not Send("PASV", "2") Then Return False
             Dim address As Match = Regex.Match(lastReply, "(\d+),(\d+),(\d+),(\d+),(\d+),(\d+)")
-            Dim numbers(5) As Integer
+            Dim numbers(5) As String
             For i As Integer = 0 To 5
-                numbers(i) = CInt(address.Groups(i + 1).Value)
+                numbers(i) = address.Groups(i + 1).Value
             Next
-            Using data As New TcpClient(String.Join(".", numbers, 0, 4), numbers(4) * 256 + numbers(5))
+            Using data As New TcpClient(String.Join(".", numbers, 0, 4), CInt(numbers(4)) * 256 + CInt(numbers(5)))
                 Using stream As NetworkStream = data.GetStream()
                     If upload Then
                         Using source As FileStream = File.OpenRead(local)
