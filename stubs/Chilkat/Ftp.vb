@@ -86,7 +86,7 @@ Public Class Ftp
         Catch ex As IOException
             lastReply = Nothing
         End Try
-        If lastReply Is Nothing Then lastReply = "Connection closed"
+        If lastReply = "" Then lastReply = "Connection closed"
         If expected.IndexOf(lastReply.Substring(0, 1)) >= 0 Then Return True
         LastErrorText = If(command, "Greeting") & ": " & lastReply
         Return False

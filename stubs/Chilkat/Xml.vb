@@ -17,10 +17,14 @@ Public Class Xml
         Return New Xml(CType(element, XmlElement))
     End Function
 
-    ' Loads the file; this object becomes its root element.
+    ' Loads the file; this object becomes its root element. False when the file can't be read.
     Public Function LoadXmlFile(ByVal path As String) As Boolean
         Dim document As New XmlDocument
-        document.Load(path)
+        Try
+            document.Load(path)
+        Catch ex As Exception
+            Return False
+        End Try
         node = document.DocumentElement
         Return True
     End Function
@@ -36,6 +40,7 @@ Public Class Xml
     End Function
 
     Public Function FirstChild() As Xml
+        If node Is Nothing Then Return Nothing
         Return Wrap(node.SelectSingleNode("*"))
     End Function
 
