@@ -319,8 +319,9 @@ Partial Public Class tordaNo
                 Dim setting As Control = buttonNamesOBJ(i)
                 ' A control registered twice is written once; the lists are written below.
                 If setting.Name.StartsWith(section) And Not TypeOf setting Is ListView And Array.IndexOf(buttonNamesOBJ, setting) = i Then
-                    If settingValue(setting) <> settingValue(defaults.Controls.Find(setting.Name, True)(0)) Then
-                        sectionNode.Add(New XElement(setting.Name.Substring(section.Length), settingValue(setting)))
+                    Dim value As String = settingValue(setting)
+                    If value <> settingValue(defaults.Controls.Find(setting.Name, True)(0)) Then
+                        sectionNode.Add(New XElement(setting.Name.Substring(section.Length), value))
                     End If
                 End If
             Next
