@@ -26,7 +26,7 @@ Partial Public Class FTPSettings
         writeToFile("path_to_mxm=" & FTPPathToMxm.Text & vbCrLf)
         writeToFile("debug.txt=" & ckDebug.Checked.ToString)
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Sub writeToFile(ByVal stringToWrite As String)

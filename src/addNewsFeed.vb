@@ -38,6 +38,6 @@ Partial Public Class addNewsFeed
         ' The caller must set mainForm first; subitem order must match that list's columns.
         mainForm.NewsfeedNewsFeed.Items.Add(litem)
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

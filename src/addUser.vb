@@ -24,7 +24,7 @@ Partial Public Class addUser
         ' list's columns.
         mainForm.FTPServerUser.Items.Add(litem)
 
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 End Class

@@ -13,15 +13,33 @@ Public Class FormTests
         End Using
     End Function
 
-    ' The program runs on its own, and a user clicks File, then Exit.
+    ' Waits for the dialog with this title and clicks it at x, y: its button.
+    Private Shared Sub ClickInDialog(ByVal title As String, ByVal x As Integer, ByVal y As Integer)
+        Dim dialog As String = Xdotool("search --sync --onlyvisible --name " & title)
+        Assert.NotEqual("", dialog)
+        Xdotool("sleep 1 mousemove --window " & dialog & " " & x & " " & y & " click 1 sleep 1")
+    End Sub
+
+    ' The program runs on its own. A user saves FTP > Settings, adds a user, adds a newsfeed, adds a
+    ' user again (after each dialog, the main window's tabs and buttons act), then clicks File, Exit.
     <Fact>
-    Public Sub ExitRemovesWorkingCopiesAndEnds()
+    Public Sub DialogsGiveTheMainWindowBackAndExitRemovesWorkingCopies()
         Dim start As New ProcessStartInfo("mono", """" & New Uri(GetType(tordaNo).Assembly.CodeBase).LocalPath & """")
         start.UseShellExecute = False
         start.WorkingDirectory = folder
         Using program As Process = Process.Start(start)
             Try
                 Dim window As String = Xdotool("search --sync --onlyvisible --name ^tordaNo$")
+                Dim addUser As String = "mousemove --window " & window & " 314 28 click 1 sleep 1 mousemove --window " & window & " 72 265 click 1"
+                Xdotool("sleep 1 mousemove --window " & window & " 42 10 click 1 sleep 1 mousemove --window " & window & " 66 29 click 1")
+                ClickInDialog("^FTP.Settings$", 164, 162)
+                Xdotool(addUser)
+                ClickInDialog("^Add.New.FTP.User$", 150, 99)
+                Xdotool("mousemove --window " & window & " 431 28 click 1 sleep 1 mousemove --window " & window & " 532 209 click 1")
+                ClickInDialog("^Create.Newsfeed$", 199, 123)
+                Xdotool(addUser)
+                ClickInDialog("^Add.New.FTP.User$", 150, 99)
+
                 File.WriteAllText("mxm_edit.xml", "working copy")
                 File.WriteAllText("mxm_edit2.xml", "working copy")
                 Xdotool("mousemove --window " & window & " 15 10 click 1 sleep 1 mousemove --window " & window & " 28 67 click 1")
@@ -30,7 +48,7 @@ Public Class FormTests
                 If Not program.HasExited Then program.Kill()
             End Try
         End Using
-        Assert.Empty(Directory.GetFiles(folder))
+        Assert.Equal(New String() {Path.Combine(folder, "ftpSettings.ini")}, Directory.GetFiles(folder))
     End Sub
 
     <Fact>
