@@ -263,6 +263,8 @@ Partial Public Class tordaNo
         SaveFileDialog.Filter = "MXM XML files (*.xml)|*.xml|All files (*.*)|*.*"
         SaveFileDialog.FilterIndex = 1
         SaveFileDialog.RestoreDirectory = True
+        ' saveFileName is the form's field, which other jobs set too: a cancelled dialog leaves it Nothing.
+        saveFileName = Nothing
         If SaveFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             saveFileName = SaveFileDialog.FileName
             ' writeToFile appends, so an existing file is deleted first. Otherwise the new

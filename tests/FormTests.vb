@@ -98,6 +98,12 @@ Public Class FormTests
         Assert.DoesNotContain("<Overrides>", saved)
         Assert.Contains("<FTPPriority>Highest</FTPPriority>", saved)
 
+        ' File > Save, then Cancel, writes nothing, not even to the file written last.
+        main.MainDiscTitle.Text = "not saved"
+        Answer("Save As", DialogResult.Cancel)
+        main.menu_SaveXML.PerformClick()
+        Assert.Equal(saved, File.ReadAllText("saved.xml"))
+
         Dim again As tordaNo = Open(Of tordaNo)()
         again.MainDiscTitle.Text = "changed before loading"
         again.parseXML("saved.xml")
