@@ -71,10 +71,11 @@ Partial Public Class FTPSettings
                 Dim value As String
                 Dim setting As String
                 ' InStr is 1-based, so with "xbox_port=21" it returns 10: the value is
-                ' Substring(10, 2) = "21" and the key is Substring(0, 9) = "xbox_port". Each line
-                ' must contain "=". Only the first one splits, so a value may itself contain "=".
+                ' Substring(10, 2) = "21" and the key is Substring(0, 9) = "xbox_port". A line
+                ' with no "=" gives an empty key, which is ignored. Only the first "=" splits, so a
+                ' value may itself contain "=".
                 value = sLine.Substring(iPosition, sLine.Length - iPosition)
-                setting = sLine.Substring(0, iPosition - 1)
+                setting = sLine.Substring(0, Math.Max(iPosition - 1, 0))
                 Try
                     ' Keys match regardless of case, and unknown keys are ignored. A repeated key
                     ' overwrites the earlier value.

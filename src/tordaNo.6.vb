@@ -154,9 +154,11 @@ Partial Public Class tordaNo
         Dim i As Integer
 
         filename = "ftpSettings.ini"
+        ' With no file yet (the settings were never saved), the fields keep their values.
+        If Not File.Exists(filename) Then
+            Exit Sub
+        End If
         Try
-            ' A missing ini file throws here. ts is still Nothing, the Finally skips Close, and
-            ' the exception reaches the caller.
             ts = File.OpenText(filename)
             s1 = ts.ReadLine()
             While Not s1 Is Nothing
@@ -164,10 +166,9 @@ Partial Public Class tordaNo
                 ' Everything after the first "=" is the value, so a password may itself contain
                 ' "=".
                 s3 = s1.Substring(i, s1.Length - i)
-                ' A line with no "=" makes i zero, and Substring(0, -1) throws. That happens
-                ' outside the inner Try, so the exception leaves readSettings once the Finally has
-                ' closed the reader.
-                s2 = s1.Substring(0, i - 1)
+                ' A line with no "=" (a blank one, say) makes i zero and gives an empty key, which
+                ' is ignored like any unknown key.
+                s2 = s1.Substring(0, Math.Max(i - 1, 0))
                 Try
                     ' Keys are matched in lowercase and values keep their case. Unknown keys are
                     ' ignored, and a repeated key keeps its last value.

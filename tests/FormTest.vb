@@ -41,6 +41,22 @@ Public MustInherit Class FormTest
         Return main
     End Function
 
+    ' Answers the message box with this title when it opens, as a user clicking its button would.
+    Protected Shared Sub Answer(ByVal title As String, ByVal result As DialogResult)
+        Dim clicker As New Timer
+        clicker.Interval = 100
+        AddHandler clicker.Tick, Sub()
+                                     For Each box As Form In Application.OpenForms
+                                         If box.Text = title Then
+                                             clicker.Dispose()
+                                             box.DialogResult = result
+                                             Exit Sub
+                                         End If
+                                     Next
+                                 End Sub
+        clicker.Start()
+    End Sub
+
     Protected Shared Function Rows(ByVal list As ListView) As String()
         Dim result As New List(Of String)
         For Each item As ListViewItem In list.Items

@@ -141,22 +141,6 @@ Public Class FormTests
         Assert.Equal("Three|http://three/|FALSE|TRUE|15|0", Rows(main.NewsfeedNewsFeed)(2))
     End Sub
 
-    ' Answers the message box with this title when it opens, as a user clicking its button would.
-    Private Shared Sub Answer(ByVal title As String, ByVal result As DialogResult)
-        Dim clicker As New Timer
-        clicker.Interval = 100
-        AddHandler clicker.Tick, Sub()
-                                     For Each box As Form In Application.OpenForms
-                                         If box.Text = title Then
-                                             clicker.Dispose()
-                                             box.DialogResult = result
-                                             Exit Sub
-                                         End If
-                                     Next
-                                 End Sub
-        clicker.Start()
-    End Sub
-
     <Fact>
     Public Sub DeleteAsksFirst()
         Dim main As tordaNo = OpenWithSample()

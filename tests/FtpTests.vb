@@ -58,6 +58,9 @@ Public Class FtpTests
     <Fact>
     Public Sub SettingsAreSavedAndReadBack()
         Dim main As tordaNo = Open(Of tordaNo)()
+        ' With no ini file yet, the dialog closed without saving leaves the main form as it was.
+        Answer("FTP Settings", DialogResult.Cancel)
+        main.FTPSettings.PerformClick()
         SaveSettings(FreePort(), "E:\Apps", True)
         Assert.Contains("path_to_mxm=E:\Apps", File.ReadAllText("ftpSettings.ini"))
 
@@ -66,7 +69,9 @@ Public Class FtpTests
         Assert.Equal("E:\Apps", shown.FTPPathToMxm.Text)
         Assert.True(shown.ckDebug.Checked)
 
-        ' With nothing listening, the debug log shows what the main form read and stops there.
+        ' With nothing listening, the debug log shows what the main form read and stops there. A
+        ' blank line in the ini file is passed over.
+        File.WriteAllText("ftpSettings.ini", vbCrLf & File.ReadAllText("ftpSettings.ini"))
         main.readSettings()
         main.connectAndGet()
         Dim log As String = File.ReadAllText("debug.txt")
