@@ -273,6 +273,7 @@ Partial Public Class tordaNo
             If Not success Then
                 'chilkat built in debugging
                 writeToFile("<FTP MODULE ERROR TEXT>: " + ftpModule.LastErrorText + vbNewLine)
+                ftpModule.Disconnect()
                 Exit Sub
             End If
         End If
@@ -297,6 +298,7 @@ Partial Public Class tordaNo
             If Not success Then
                 'chilkat built in debugging
                 writeToFile("<FTP MODULE ERROR TEXT>: " + ftpModule.LastErrorText + vbNewLine)
+                ftpModule.Disconnect()
                 Exit Sub
             End If
         End If
@@ -372,6 +374,7 @@ Partial Public Class tordaNo
             If Not success Then
                 'chilkat built in debugging
                 writeToFile("<FTP MODULE ERROR TEXT>: " + ftpModule.LastErrorText + vbNewLine)
+                ftpModule.Disconnect()
                 Exit Sub
             End If
         End If
@@ -398,6 +401,7 @@ Partial Public Class tordaNo
             If Not success Then
                 'chilkat built in debugging
                 writeToFile("<FTP MODULE ERROR TEXT>: " + ftpModule.LastErrorText + vbNewLine)
+                ftpModule.Disconnect()
                 Exit Sub
             End If
         End If
@@ -408,6 +412,7 @@ Partial Public Class tordaNo
             If Not success Then
                 'chilkat built in debugging
                 writeToFile("<FTP MODULE ERROR TEXT>: " + ftpModule.LastErrorText + vbNewLine)
+                ftpModule.Disconnect()
                 Exit Sub
             End If
         End If
