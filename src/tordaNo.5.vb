@@ -29,13 +29,17 @@ Partial Public Class tordaNo
     End Sub
 
     Public Sub parseXML(ByVal fileName As String)
+        Dim rootNode As New Chilkat.Xml
+
+        ' A file that cannot be read as XML leaves the form as it was.
+        If Not rootNode.LoadXmlFile(fileName) Then
+            MsgBox("File could not be opened or is not valid XML: " + fileName)
+            Exit Sub
+        End If
         ' Both lists are cleared so that loading a second file does not add its entries to the
         ' first.
         FTPServerUser.Items.Clear()
         NewsfeedNewsFeed.Items.Clear()
-        Dim rootNode As New Chilkat.Xml
-
-        rootNode.LoadXmlFile(fileName)
 
         config = rootNode.FirstChild()
 
