@@ -26,7 +26,7 @@ Partial Public Class tordaNo
         Me.MenuItem1 = New System.Windows.Forms.MenuItem
         Me.menu_LoadXML = New System.Windows.Forms.MenuItem
         Me.menu_SaveXML = New System.Windows.Forms.MenuItem
-        Me.MenuItem9 = New System.Windows.Forms.MenuItem
+        Me.menu_Exit = New System.Windows.Forms.MenuItem
         Me.MenuItem7 = New System.Windows.Forms.MenuItem
         Me.FTPSettings = New System.Windows.Forms.MenuItem
         Me.FTP_GetMXM = New System.Windows.Forms.MenuItem
@@ -156,7 +156,7 @@ Partial Public Class tordaNo
         'MenuItem1
         '
         Me.MenuItem1.Index = 0
-        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.menu_LoadXML, Me.menu_SaveXML, Me.MenuItem9})
+        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.menu_LoadXML, Me.menu_SaveXML, Me.menu_Exit})
         Me.MenuItem1.Text = "File"
         '
         'menu_LoadXML
@@ -169,10 +169,10 @@ Partial Public Class tordaNo
         Me.menu_SaveXML.Index = 1
         Me.menu_SaveXML.Text = "Save XML File (Local)"
         '
-        'MenuItem9
+        'menu_Exit
         '
-        Me.MenuItem9.Index = 2
-        Me.MenuItem9.Text = "Exit"
+        Me.menu_Exit.Index = 2
+        Me.menu_Exit.Text = "Exit"
         '
         'MenuItem7
         '

@@ -136,7 +136,7 @@ Partial Public Class tordaNo
     ''' The settings dialog is modal. The ini file is reread only after it closes, so the fields
     ''' reflect what it saved.
     ''' </summary>
-    Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FTPSettings.Click
+    Private Sub FTPSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FTPSettings.Click
         Dim formAutoData As FTPSettings = New FTPSettings()
         formAutoData.ShowDialog(Me)
         ' ok, that's it; we'll wrap all of this up in another form.
@@ -458,7 +458,7 @@ Partial Public Class tordaNo
     ''' Local working copies are deleted first, because End stops the process at once without
     ''' raising the form's closing events.
     ''' </summary>
-    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
+    Private Sub menu_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menu_Exit.Click
         If File.Exists("mxm_edit.xml") Then
             File.Delete("mxm_edit.xml")
         End If

@@ -6,7 +6,7 @@ Partial Public Class tordaNo
 
 #End Region
 
-    Private Sub MenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menu_LoadXML.Click
+    Private Sub menu_LoadXML_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menu_LoadXML.Click
         Dim fileName As String
 
         Dim openFileDialog As System.Windows.Forms.OpenFileDialog = New System.Windows.Forms.OpenFileDialog()
@@ -259,7 +259,7 @@ Partial Public Class tordaNo
     End Sub
 
     '******saveFile Save button function
-    Private Sub MenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menu_SaveXML.Click
+    Private Sub menu_SaveXML_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menu_SaveXML.Click
 
         Dim SaveFileDialog As New SaveFileDialog
 

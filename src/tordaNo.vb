@@ -46,7 +46,7 @@ Partial Public Class tordaNo
     Friend WithEvents renroRex_Menu As System.Windows.Forms.MainMenu
     Friend WithEvents lURL As System.Windows.Forms.Label
     Friend WithEvents renroRex_ToolTip As System.Windows.Forms.ToolTip
-    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
+    Friend WithEvents menu_Exit As System.Windows.Forms.MenuItem
     Friend WithEvents tMain As System.Windows.Forms.TabPage
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents MainLoadSkin As System.Windows.Forms.TextBox
