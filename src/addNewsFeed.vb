@@ -32,8 +32,8 @@ Partial Public Class addNewsFeed
         End If
 
         ' Spinners keep the default 0 to 100 range, so these cells hold whole numbers like "30".
-        litem.SubItems.Add((spAddUpdateInterval.Value.ToString))
-        litem.SubItems.Add((spAddRotateItem.Value.ToString))
+        litem.SubItems.Add(spAddUpdateInterval.Value.ToString)
+        litem.SubItems.Add(spAddRotateItem.Value.ToString)
 
         ' The caller must set mainForm first; subitem order must match that list's columns.
         mainForm.NewsfeedNewsFeed.Items.Add(litem)

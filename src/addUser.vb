@@ -15,7 +15,7 @@ Partial Public Class addUser
 
     Public Sub bAddUserNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bAddUserNew.Click
 
-        Dim litem As ListViewItem = New ListViewItem((Me.tAddUserName.Text))
+        Dim litem As ListViewItem = New ListViewItem(Me.tAddUserName.Text)
 
         litem.SubItems.Add(Me.tAddUserPass.Text)
         litem.SubItems.Add(Me.tRootDir.Text)

@@ -221,8 +221,6 @@ Partial Public Class tordaNo
     End Sub
 
     Sub connectAndGet()
-        ' This is compared with DEBUGFTP, which comes from the "debug.txt" key in the ini file.
-        Dim DEBUGFTPBOOL = True
         Dim success As Boolean
         'ftp settings
         ftpModule.Hostname = FTPXBoxIP
@@ -231,7 +229,7 @@ Partial Public Class tordaNo
         ' FTPPort is a String and is converted to the integer Port on assignment.
         ftpModule.Port = FTPPort
 
-        If DEBUGFTP = DEBUGFTPBOOL Then
+        If DEBUGFTP Then
             ' saveFileName is switched to debug.txt before any writeToFile call in this method.
             saveFileName = "debug.txt"
             writeToFile("------------------------------------------------" + vbNewLine)
@@ -248,7 +246,7 @@ Partial Public Class tordaNo
 
         ' In debug mode a failed step is logged and the method exits. The ftpError message box
         ' below is then never shown.
-        If DEBUGFTP = DEBUGFTPBOOL Then
+        If DEBUGFTP Then
             writeToFile("<FTP DBG> --------> Connected Successfully?: " + success.ToString + vbNewLine)
             If Not success Then
                 writeToFile("<FTP DBG>: Check your IP settings, username and password settings in the MXM.XML that is CURRENTLY on your XBox")
@@ -268,7 +266,7 @@ Partial Public Class tordaNo
         success = ftpModule.ChangeRemoteDir(FTPPath)
         ' The colon strip changes the FTPPath field itself, e.g. "E:\Apps\MXM" becomes
         ' "E\Apps\MXM". The next readSettings loads the original value again.
-        If DEBUGFTP = DEBUGFTPBOOL Then
+        If DEBUGFTP Then
             writeToFile("<FTP DBG> --------> Found FTPPath (" + FTPPath + ")?: " + success.ToString + vbNewLine)
             If Not success Then
                 'chilkat built in debugging
@@ -293,7 +291,7 @@ Partial Public Class tordaNo
         'get file
         success = ftpModule.GetFile("mxm.xml", "mxm_edit.xml")
 
-        If DEBUGFTP = DEBUGFTPBOOL Then
+        If DEBUGFTP Then
             writeToFile("<FTP DBG> --------> Found MXM.XML?: " + success.ToString + vbNewLine)
             If Not success Then
                 'chilkat built in debugging
@@ -320,7 +318,6 @@ Partial Public Class tordaNo
     ''' mxm_backup.xml.
     ''' </summary>
     Sub saveAndSend()
-        Dim DEBUGFTPBOOL = True
         Dim success As Boolean
         'save file first
         saveFileName = "mxm_edit2.xml"
@@ -337,7 +334,7 @@ Partial Public Class tordaNo
         ftpModule.Password = FTPPass
         ftpModule.Port = FTPPort
 
-        If DEBUGFTP = DEBUGFTPBOOL Then
+        If DEBUGFTP Then
             saveFileName = "debug.txt"
             writeToFile("------------------------------------------------" + vbNewLine)
             writeToFile("<FTP DBG> Sending XML to Xbox" + vbNewLine)
@@ -355,7 +352,7 @@ Partial Public Class tordaNo
             Exit Sub
         End If
 
-        If DEBUGFTP = DEBUGFTPBOOL Then
+        If DEBUGFTP Then
             writeToFile("<FTP DBG> --------> Connected Successfully?: " + success.ToString + vbNewLine)
             If Not success Then
                 writeToFile("<FTP DBG>: Check your IP settings, username and password settings in the MXM.XML that is CURRENTLY on your XBox")
@@ -369,7 +366,7 @@ Partial Public Class tordaNo
 
         '// Change to the remote directory
         success = ftpModule.ChangeRemoteDir(FTPPath)
-        If DEBUGFTP = DEBUGFTPBOOL Then
+        If DEBUGFTP Then
             writeToFile("<FTP DBG> --------> Found FTPPath (" + FTPPath + ")?: " + success.ToString + vbNewLine)
             If Not success Then
                 'chilkat built in debugging
@@ -386,7 +383,7 @@ Partial Public Class tordaNo
         'delete old backup!
         success = ftpModule.DeleteRemoteFile("mxm_backup.xml")
         ' The result of the delete is only logged, so a console with no backup still continues.
-        If DEBUGFTP = DEBUGFTPBOOL Then
+        If DEBUGFTP Then
             writeToFile("<FTP DBG> --------> Deleted old MXM_Backup.xml?: " + success.ToString + vbNewLine)
             If Not success Then
                 writeToFile("<FTP DBG> MXM_Backup.xml not found on Xbox" + vbNewLine)
@@ -396,7 +393,7 @@ Partial Public Class tordaNo
         success = ftpModule.RenameRemoteFile("mxm.xml", "mxm_backup.xml")
         ' Outside debug mode the rename result is not checked. Only the PutFile result below stops
         ' the method.
-        If DEBUGFTP = DEBUGFTPBOOL Then
+        If DEBUGFTP Then
             writeToFile("<FTP DBG> --------> Renamed current MXM.XML to MXM_Backup.XML?: " + success.ToString + vbNewLine)
             If Not success Then
                 'chilkat built in debugging
@@ -407,7 +404,7 @@ Partial Public Class tordaNo
         End If
         'put new: from LOCAL to REMOTE XBOX
         success = ftpModule.PutFile("mxm_edit2.xml", "mxm.xml")
-        If DEBUGFTP = DEBUGFTPBOOL Then
+        If DEBUGFTP Then
             writeToFile("<FTP DBG> --------> Copied Local MXM.XML to XBOX?: " + success.ToString + vbNewLine)
             If Not success Then
                 'chilkat built in debugging

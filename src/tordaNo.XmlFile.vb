@@ -86,7 +86,6 @@ Partial Public Class tordaNo
 
     Public Sub searchTag(ByVal tagToSearch As String, ByVal buttonToEdit As Object)
         Dim countChildren As Integer
-        Dim currentTag As String
         Dim currentValue As String
         Dim currentObject As String
         Dim i As Integer
@@ -131,9 +130,9 @@ Partial Public Class tordaNo
                 listViewData = New ListViewItem("")
                 listViewData.SubItems.Add("")
                 listViewData.SubItems.Add("")
-                Do While i <= CInt(countChildren - 1)
-                    currentObject = config.GetChildWithTag(tagToSearch).GetChild(i).Tag.ToString.ToUpper
-                    currentValue = config.GetChildWithTag(tagToSearch).GetChild(i).Content.ToString
+                Do While i <= countChildren - 1
+                    currentObject = config.GetChildWithTag(tagToSearch).GetChild(i).Tag.ToUpper
+                    currentValue = config.GetChildWithTag(tagToSearch).GetChild(i).Content
                     Select Case currentObject
                         Case "NAME"
                             listViewData.SubItems(0).Text = currentValue
@@ -239,8 +238,8 @@ Partial Public Class tordaNo
 
     Public Sub bDelUser_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bDelUser.Click
         If Not FTPServerUser.FocusedItem Is Nothing Then
-            Dim result As String = MsgBox("Delete User: " + FTPServerUser.FocusedItem.SubItems(0).Text.ToString, MsgBoxStyle.OKCancel, "Delete User?")
-            If CDbl(result) = MsgBoxResult.Ok Then FTPServerUser.FocusedItem.Remove()
+            Dim result As MsgBoxResult = MsgBox("Delete User: " + FTPServerUser.FocusedItem.SubItems(0).Text, MsgBoxStyle.OKCancel, "Delete User?")
+            If result = MsgBoxResult.Ok Then FTPServerUser.FocusedItem.Remove()
         End If
     End Sub
 
@@ -252,9 +251,9 @@ Partial Public Class tordaNo
 
     Private Sub bDelNewsfeed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bDelNewsfeed.Click
         If Not NewsfeedNewsFeed.FocusedItem Is Nothing Then
-            Dim result As String = MsgBox("Delete Newsfeed: " + NewsfeedNewsFeed.FocusedItem.SubItems(0).Text.ToString, MsgBoxStyle.OKCancel, "Delete Newsfeed?")
+            Dim result As MsgBoxResult = MsgBox("Delete Newsfeed: " + NewsfeedNewsFeed.FocusedItem.SubItems(0).Text, MsgBoxStyle.OKCancel, "Delete Newsfeed?")
 
-            If CDbl(result) = MsgBoxResult.Ok Then NewsfeedNewsFeed.FocusedItem.Remove()
+            If result = MsgBoxResult.Ok Then NewsfeedNewsFeed.FocusedItem.Remove()
         End If
     End Sub
 
