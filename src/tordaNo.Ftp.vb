@@ -137,20 +137,20 @@ Partial Public Class tordaNo
     ''' reflect what it saved.
     ''' </summary>
     Private Sub FTPSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FTPSettings.Click
-        Dim formAutoData As FTPSettings = New FTPSettings()
-        formAutoData.ShowDialog(Me)
+        Dim settingsForm As FTPSettings = New FTPSettings()
+        settingsForm.ShowDialog(Me)
         ' ok, that's it; we'll wrap all of this up in another form.
         ' let's also read settings here.
         readSettings()
     End Sub
     ''' <summary>
     ''' Reads ftpSettings.ini as key=value lines. With "xbox_port=21", InStr gives 10 (1-based), so
-    ''' s3 = Substring(10, 2) = "21" and s2 = Substring(0, 9) = "xbox_port".
+    ''' value = Substring(10, 2) = "21" and setting = Substring(0, 9) = "xbox_port".
     ''' </summary>
     Sub readSettings()
         Dim filename As String
-        Dim ts As StreamReader
-        Dim s1 As String, s2 As String, s3 As String
+        Dim objReader As StreamReader
+        Dim sLine As String, setting As String, value As String
         Dim i As Integer
 
         filename = "ftpSettings.ini"
@@ -159,37 +159,37 @@ Partial Public Class tordaNo
             Exit Sub
         End If
         Try
-            ts = File.OpenText(filename)
-            s1 = ts.ReadLine()
-            While Not s1 Is Nothing
-                i = InStr(s1, "=", CompareMethod.Text)
+            objReader = File.OpenText(filename)
+            sLine = objReader.ReadLine()
+            While Not sLine Is Nothing
+                i = InStr(sLine, "=", CompareMethod.Text)
                 ' Everything after the first "=" is the value, so a password may itself contain
                 ' "=".
-                s3 = s1.Substring(i, s1.Length - i)
+                value = sLine.Substring(i, sLine.Length - i)
                 ' A line with no "=" (a blank one, say) makes i zero and gives an empty key, which
                 ' is ignored like any unknown key.
-                s2 = s1.Substring(0, Math.Max(i - 1, 0))
+                setting = sLine.Substring(0, Math.Max(i - 1, 0))
                 Try
                     ' Keys are matched in lowercase and values keep their case. Unknown keys are
                     ' ignored, and a repeated key keeps its last value.
-                    Select Case s2.ToLower
+                    Select Case setting.ToLower
                         Case "xbox_ip"
-                            FTPXBoxIP = s3
+                            FTPXBoxIP = value
                         Case "xbox_port"
                             ' Val reads leading digits, so "21x" gives 21 and non-numeric text
                             ' gives 0. The number is stored back into the String field FTPPort.
-                            FTPPort = Val(s3)
+                            FTPPort = Val(value)
                         Case "username"
-                            FTPUser = s3
+                            FTPUser = value
                         Case "password"
-                            FTPPass = s3
+                            FTPPass = value
                         Case "path_to_mxm"
-                            FTPPath = s3
+                            FTPPath = value
                         Case "debug.txt"
                             ' The text is converted to Boolean ("True", "False" or a number). Any
                             ' other text throws, and the Catch below shows the message box and
                             ' moves on to the next line.
-                            DEBUGFTP = s3
+                            DEBUGFTP = value
                     End Select
                 Catch e As Exception
                     MsgBox("File could not be opened or written to." & vbNewLine & _
@@ -197,10 +197,10 @@ Partial Public Class tordaNo
    "permissions for the desired directory." & vbNewLine & vbNewLine & _
    "Exception: " & e.Message)
                 End Try
-                s1 = ts.ReadLine()
+                sLine = objReader.ReadLine()
             End While
         Finally
-            If ts IsNot Nothing Then ts.Close()
+            If objReader IsNot Nothing Then objReader.Close()
         End Try
     End Sub
 
