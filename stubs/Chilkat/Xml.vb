@@ -40,7 +40,6 @@ Public Class Xml
     End Function
 
     Public Function FirstChild() As Xml
-        If node Is Nothing Then Return Nothing
         Return Wrap(node.SelectSingleNode("*"))
     End Function
 
